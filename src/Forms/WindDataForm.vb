@@ -209,7 +209,7 @@ Friend Class WindDataForm
 		Dim row As DataGridViewRow
 		Dim format = "0.0000"
 
-		For dir = 0 To 15
+		For dir As Integer = 0 To 15
 			If dir < Me._gridFrequency.Rows.Count Then
 				row = Me._gridFrequency.Rows(dir)
 			Else

@@ -1,0 +1,23 @@
+Namespace Model
+''' <summary>
+''' Star file directions, clockwise from north: the row order of a star file and its grids.
+''' </summary>
+Public Enum EnumStarDirections
+    N = 0
+    NNE = 1
+    NE = 2
+    ENE = 3
+    E = 4
+    ESE = 5
+    SE = 6
+    SSE = 7
+    S = 8
+    SSW = 9
+    SW = 10
+    WSW = 11
+    W = 12
+    WNW = 13
+    NW = 14
+    NNW = 15
+End Enum
+End Namespace
