@@ -20,4 +20,14 @@ Public Class StarDataFileTests
         Assert.Equal(12.5, read.WindSpeeds(5))
         Assert.Equal(0.772, read.WindSpeeds(0))
     End Sub
+
+    <Fact>
+    Public Sub ValidateReportsALastSpeedLowerThanTheOneBeforeIt()
+        Dim star As New StarDataFile()
+        star.AStabilityArray.StabilityArrayData(0, 0) = 1.0
+        star.WindSpeeds = New Double() {0.772, 2.572, 4.373, 6.945, 11.83, 9.774, 0, 0, 0, 0, 0, 0, 0, 0, 0}
+        Dim message As String = ""
+        Assert.True(star.Validate(message))
+        Assert.Equal("Average Wind Speeds must be increasing from the previous column.", message)
+    End Sub
 End Class

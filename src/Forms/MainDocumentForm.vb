@@ -245,7 +245,7 @@ Public Class MainDocumentForm
 
     End Sub
 
-    Private Sub btnEndProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEndProgram.Click
+    Private Sub btnEndProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEndProgram.Click, ExitToolStripMenuItem.Click
         EndProgram()
     End Sub
 

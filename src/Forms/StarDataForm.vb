@@ -291,6 +291,7 @@ Public Class StarDataForm
     Private Sub chkGArray_CheckedChanged(sender As Object, e As EventArgs) Handles chkGArray.CheckedChanged
         ' This also blocks the CheckedChanged raised when New sets the box.
         If _IsLoading Then Exit Sub
+        _DataFile.GStabilityArray.IsLoaded = chkGArray.Checked
         Dim GTab As TabPage
 
         If chkGArray.Checked Then
