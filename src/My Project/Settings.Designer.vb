@@ -6,14 +6,6 @@ Namespace My
 Partial Friend NotInheritable Class MySettings
     Inherits System.Configuration.ApplicationSettingsBase
 
-    Private Shared defaultInstance As MySettings = CType(System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
-
-    Public Shared ReadOnly Property [Default]() As MySettings
-        Get
-            Return defaultInstance
-        End Get
-    End Property
-
     <System.Configuration.ApplicationScopedSetting(), System.Configuration.DefaultSettingValue("0.01")> _
     Public ReadOnly Property StarDataThreshold() As Double
         Get
@@ -29,12 +21,7 @@ Partial Friend NotInheritable Class MySettings
     End Property
 End Class
 
-<HideModuleName()> _
 Friend Module MySettingsProperty
-    Friend ReadOnly Property Settings() As MySettings
-        Get
-            Return MySettings.Default
-        End Get
-    End Property
+    Friend ReadOnly Settings As New MySettings()
 End Module
 End Namespace
