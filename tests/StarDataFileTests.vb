@@ -109,4 +109,19 @@ Public Class StarDataFileTests
         Assert.True(star.Validate(message))
         Assert.Equal("Average Wind Speeds must be increasing from the previous column.", message)
     End Sub
+
+    <Fact>
+    Public Sub ValidateChecksTheLastSpeedInUse()
+        Dim star As New StarDataFile()
+        star.AStabilityArray.StabilityArrayData(0, 0) = 1.0
+        star.WindSpeedCount = 7
+        Dim message As String = ""
+        star.Validate(message)
+        Assert.Equal("Average Wind Speeds must be greater than zero.", message)
+
+        star.WindSpeedCount = 15
+        star.WindSpeeds = New Double() {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15}
+        Assert.True(star.Validate(message))
+        Assert.Equal("", message)
+    End Sub
 End Class

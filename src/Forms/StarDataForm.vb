@@ -77,7 +77,11 @@ Public Class StarDataForm
         Dim cellValue As String = "0.00000"
 
         For directionIndex = 0 To 15
-            dataRow = oneDataGrid.Rows(oneDataGrid.Rows.Add)
+            If directionIndex < oneDataGrid.Rows.Count Then
+                dataRow = oneDataGrid.Rows(directionIndex)
+            Else
+                dataRow = oneDataGrid.Rows(oneDataGrid.Rows.Add)
+            End If
             dataRow.Cells(columnPrefix & "Directions").Value = Helpers.GetStarDirectionString(directionIndex)
             dataRow.Cells(columnPrefix & "Directions").ReadOnly = True
 

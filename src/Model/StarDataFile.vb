@@ -529,7 +529,7 @@ ExitFunction:
         Dim firstCheck As Boolean = False
         Dim hasGivenIncreasingFirstError As Boolean = False
         Dim response As Boolean = True
-        For i As Integer = 0 To Me.WindSpeedCount - 2
+        For i As Integer = 0 To Me.WindSpeedCount - 1
             previousWindSpeed = Me.WindSpeeds(i)
 
             If previousWindSpeed <= 0.0 And Not firstCheck Then
@@ -545,7 +545,7 @@ ExitFunction:
 
             ' A next speed of zero or less is left to the greater-than-zero message; each message
             ' is added at most once. Speeds 1, 3, 2 give one "increasing" message.
-            If i < (Me.WindSpeedCount - 1) And Not hasGivenIncreasingFirstError And previousWindSpeed >= Me.WindSpeeds(i + 1) And Me.WindSpeeds(i + 1) > 0.0 Then
+            If i < (Me.WindSpeedCount - 1) AndAlso Not hasGivenIncreasingFirstError AndAlso previousWindSpeed >= Me.WindSpeeds(i + 1) AndAlso Me.WindSpeeds(i + 1) > 0.0 Then
                 response = False
                 If responseOK Then
                     pErrorMessage = pErrorMessage & "  "
