@@ -101,21 +101,16 @@ Public Class StarDataFileTests
     End Sub
 
     <Fact>
-    Public Sub ValidateReportsALastSpeedLowerThanTheOneBeforeIt()
+    Public Sub ValidateChecksTheLastSpeedInUse()
         Dim star As New StarDataFile()
         star.AStabilityArray.StabilityArrayData(0, 0) = 1.0
         star.WindSpeeds = New Double() {0.772, 2.572, 4.373, 6.945, 11.83, 9.774, 0, 0, 0, 0, 0, 0, 0, 0, 0}
         Dim message As String = ""
         Assert.True(star.Validate(message))
         Assert.Equal("Average Wind Speeds must be increasing from the previous column.", message)
-    End Sub
 
-    <Fact>
-    Public Sub ValidateChecksTheLastSpeedInUse()
-        Dim star As New StarDataFile()
-        star.AStabilityArray.StabilityArrayData(0, 0) = 1.0
+        star.SetInitialWindSpeeds()
         star.WindSpeedCount = 7
-        Dim message As String = ""
         star.Validate(message)
         Assert.Equal("Average Wind Speeds must be greater than zero.", message)
 
