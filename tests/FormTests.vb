@@ -96,10 +96,15 @@ Public Class FormTests
     <Fact>
     Public Sub EditsInTheWindWindowChangeTheFileAndTheAverageShown()
         Dim wind As WindDataFile = WindDataFileTests.ValidWindFile()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName() & ".wnd")
+        Assert.True(wind.SaveFileAs(path))
+        IO.File.Delete(path)
         Using form As New WindDataForm(wind)
             Assert.Equal("3.50000", form.txtUBAR.Text)
+            Assert.False(form.IsChanged)
             form.gridDirectionFreq.Rows(0).Cells("colFrequency").Value = "0.5"
             Assert.Equal(0.5, wind.PERD(0))
+            Assert.True(form.IsChanged)
             Assert.Equal("5.03125", form.txtUBAR.Text)
 
             form.gridArithmaticAvg.Rows(0).Cells("colArithmaticN").Value = "7.00"

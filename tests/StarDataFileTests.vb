@@ -29,13 +29,13 @@ Public Class StarDataFileTests
 
     <Fact>
     Public Sub AFileWithoutGReadsByDirectionTextAndLeavesGNotLoaded()
-        ' Rows run from NNW back to N, seven speeds, no G table.
+        ' Rows run from NNW back to N, three decimals, seven speeds, no G table.
         Dim lines As New List(Of String)
         For Each stabilityClass As String In {"A", "B", "C", "D", "E", "F"}
             For direction As Integer = 15 To 0 Step -1
                 Dim code As String = Modules.Helpers.GetStarDirectionString(CType(direction, EnumStarDirections))
-                Dim first As String = If(stabilityClass = "C", (direction / 100).ToString("F5"), "0.00000")
-                lines.Add(code.PadLeft(4) & " " & stabilityClass & " " & first & String.Concat(Enumerable.Repeat("0.00000", 6)))
+                Dim first As String = If(stabilityClass = "C", (direction / 100).ToString("F3"), "0.000")
+                lines.Add(code.PadLeft(4) & " " & stabilityClass & " " & first & String.Concat(Enumerable.Repeat("0.000", 6)))
             Next
         Next
         lines.Add("These are the average wind speeds in meters per second")
@@ -65,6 +65,7 @@ Public Class StarDataFileTests
         Assert.False(star.LoadFile(coarse))
         Assert.Equal("Star Data File didn't contain at between 3 and 6 decimal places.", star.ErrorMessage)
         Assert.False(star.IsLoaded)
+        IO.File.Open(coarse, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
     End Sub
 
     <Fact>
@@ -84,11 +85,11 @@ Public Class StarDataFileTests
         Assert.Equal("", message)
 
         star.GStabilityArray.StabilityArrayData(1, 1) = 0.38
-        Assert.True(star.Validate(message))
+        Assert.False(star.Validate(message))
         Assert.StartsWith("Total of stability arrays not within threshold (0.01) of 1.0 (Total is 0.98", message)
 
         star.WindSpeeds(2) = 0.0
-        Assert.True(star.Validate(message))
+        Assert.False(star.Validate(message))
         Assert.EndsWith(")." & "  Average Wind Speeds must be greater than zero.", message)
 
         star.GStabilityArray.StabilityArrayData(2, 14) = -0.01

@@ -65,6 +65,7 @@ Public Class WindDataFileTests
         wind.UDAV(4, 7) = 12.25
         wind.UDCAT(5, 9) = 8.5
         wind.ExtendedValues("StationName") = "Harbour"
+        wind.ExtendedValues("Comments") = "mast height=10 m"
         wind.CalculateUBAR()
         Dim path As String = IO.Path.Combine(_folder, "site.wnd")
         Assert.True(wind.SaveFileAs(path), wind.ErrorMessage)
@@ -77,6 +78,7 @@ Public Class WindDataFileTests
         Assert.Equal(wind.UDAV, read.UDAV)
         Assert.Equal(wind.UDCAT, read.UDCAT)
         Assert.Equal("Harbour", read.ExtendedValues("StationName"))
+        Assert.Equal("mast height=10 m", read.ExtendedValues("Comments"))
         Assert.True(read.IsLoaded)
     End Sub
 

@@ -177,9 +177,9 @@ Public Class MainDocumentForm
     End Function
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
-        Dim ChildForm As IChildFormInterface = GetChildFormInteface()
-
         Try
+            Dim ChildForm As IChildFormInterface = GetChildFormInteface()
+
             ' The window title changes only when SaveFileAs returns True.
             If ChildForm.SaveFileAs("") Then
                 'Store New File Name

@@ -250,7 +250,7 @@ Public Class StarDataForm
         End Try
     End Sub
 
-    Private Sub dataGridG_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridF.CellValueChanged, dataGridG.CellValueChanged
+    Private Sub dataGridG_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridG.CellValueChanged
         Try
             UpdateDataFile(_DataFile.GStabilityArray, _dataGridG, "G")
         Catch error_ As Exception

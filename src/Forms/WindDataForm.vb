@@ -357,6 +357,7 @@ Friend Class WindDataForm
 	''' </summary>
 	Private Sub UpdateDataFilePERD()
 		If Me._IsLoading Then Return
+		Me._IsChanged = True
 		Dim strFreq As String
 
 		'16 rows
@@ -387,6 +388,7 @@ Friend Class WindDataForm
 
 	Private Sub UpdateDataFileHarmonicFreq()
 		If Me._IsLoading Then Return
+		Me._IsChanged = True
 		Dim row As DataGridViewRow
 
 		Dim strFreq As String
@@ -419,6 +421,7 @@ Friend Class WindDataForm
 
 	Private Sub UpdateDataFileArithmaticAvg()
 		If Me._IsLoading Then Return
+		Me._IsChanged = True
 		Dim row As DataGridViewRow
 
 		Dim strFreq As String
@@ -451,6 +454,7 @@ Friend Class WindDataForm
 
 	Private Sub UpdateDataFileFrequency()
 		If Me._IsLoading Then Return
+		Me._IsChanged = True
 		Dim row As DataGridViewRow
 		Dim strFreq As String
 
@@ -479,6 +483,7 @@ Friend Class WindDataForm
 
 	Private Sub UpdateDataFileExtended()
 		If Me._IsLoading Then Return
+		Me._IsChanged = True
 		Dim key As String
 		Dim value As String
 		For Each r As DataGridViewRow In Me.gridExtended.Rows

@@ -254,12 +254,12 @@ Public Class StarDataFile
             End If
             ' The path is kept even if the read fails; IsLoaded is only set on success.
             _filePath = path
-            Dim sr As New System.IO.StreamReader(path)
-            ' The count and decimals must be set before ReadInFile, since they fix the field width
-            ' and column count; this call also rewinds to the start.
-            SetWindsoeedCountFromFile(sr)
-            ReadInFile(sr)
-            sr.Close()
+            Using sr As New System.IO.StreamReader(path)
+                ' The count and decimals must be set before ReadInFile, since they fix the field
+                ' width and column count; this call also rewinds to the start.
+                SetWindsoeedCountFromFile(sr)
+                ReadInFile(sr)
+            End Using
             _isLoaded = True
             responseval = True
         Catch ex As Exception
@@ -341,10 +341,9 @@ Public Class StarDataFile
                 If aStabilityArray.StabilityClass <> stabilityClassString Then Throw New Exception("Did not find the proper stability array in the line")
 
                 For j As Integer = 0 To WindSpeedCount - 1
-                    ' Field j starts at charCount * (j + 1), treating the 7-character label
-                    ' written by WriteStabilityArray as one field wide; with 5 decimals charCount
-                    ' is 7 and the first value starts at column 7.
-                    startPostion = charCount + (charCount) * j
+                    ' Field j starts after the 7-character label written by WriteStabilityArray,
+                    ' so the first value starts at column 7 whatever the field width.
+                    startPostion = 7 + (charCount) * j
                     directionValue = Double.Parse(line.Substring(startPostion, charCount))
                     ' The row comes from the direction text, not from the line order in the file.
                     directionEnumResponse = Helpers.GetStarDirectionEnum(directionString)
@@ -370,12 +369,14 @@ Public Class StarDataFile
             Dim words() As String = line.Split(New Char() {","c})
             Dim curWindSpeed As Double
             Dim gotSpeeds As Integer = 0
+            Dim readSpeeds() As Double = CType(_windSpeeds.Clone(), Double())
             For Each windspeed As String In words
                 curWindSpeed = Double.Parse(windspeed)
 
-                _windSpeeds(gotSpeeds) = curWindSpeed
+                readSpeeds(gotSpeeds) = curWindSpeed
                 gotSpeeds += 1
             Next
+            _windSpeeds = readSpeeds
             ' Assigns the field directly, so no 6 to 15 check runs and the child arrays keep the
             ' count taken from the first line.
             _windSpeedCount = gotSpeeds
@@ -510,11 +511,9 @@ Public Class StarDataFile
             _errorMessage = "Total of stability arrays not within threshold (" & My.Settings.StarDataThreshold.ToString() & ") of 1.0 (Total is " & AllFrequencies.ToString() & ")."
         End If
 
-        ' Wind speed problems only append to the message; they never make Validate return False.
-        responseOK = ValidateWindSpeeds(_errorMessage)
-        If Not responseOK Then
-            responseOK = True
-        End If
+        ' Wind speed problems only append to the message; they never make Validate return False,
+        ' so the result stays that of the threshold check.
+        ValidateWindSpeeds(_errorMessage)
 
 ExitFunction:
         message = _errorMessage

@@ -167,11 +167,10 @@ Public Class WindDataFile
             End If
             _FilePath = path
 
-            Dim inFile As Microsoft.VisualBasic.FileIO.TextFieldParser
-            inFile = New Microsoft.VisualBasic.FileIO.TextFieldParser(path)
-            inFile.TextFieldType = FileIO.FieldType.FixedWidth
-            Call ReadInFile(inFile)
-            inFile.Close()
+            Using inFile As New Microsoft.VisualBasic.FileIO.TextFieldParser(path)
+                inFile.TextFieldType = FileIO.FieldType.FixedWidth
+                Call ReadInFile(inFile)
+            End Using
             _IsLoaded = True
             retVal = True
         Catch ex As Exception
@@ -231,7 +230,7 @@ Public Class WindDataFile
         'Ignore the header line
         inFile.ReadLine()
         While Not inFile.EndOfData
-            currentRow = inFile.ReadFields
+            currentRow = inFile.ReadLine().Split(New Char() {"="c}, 2)
             If Not ExtendedAttributeKeys.Contains(currentRow(0)) Then
                 Throw New Exception("Found unknown extended field: " + currentRow(0))
             End If
