@@ -225,8 +225,6 @@ Public Class WindDataFile
         Next
 
         ' Loop for all of the extended fields
-        inFile.TextFieldType = FileIO.FieldType.Delimited
-        inFile.SetDelimiters("=")
         'Ignore the header line
         inFile.ReadLine()
         While Not inFile.EndOfData
