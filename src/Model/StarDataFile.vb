@@ -564,7 +564,7 @@ ExitFunction:
     Private Function CheckForNegative(ByRef inStabilityArray As StabilityArray) As Boolean
         ' Covers every cell, including columns past WindSpeedCount, so unused columns must hold no
         ' negatives.
-        Dim isNonNegative As CheckHandler(Of Double, Boolean) = Function(check As Double) check >= 0.0
+        Dim isNonNegative As Func(Of Double, Boolean) = Function(check As Double) check >= 0.0
         Return inStabilityArray.StabilityArrayData.Cast(Of Double)().Aggregate(Of Boolean)(True, Function(current As Boolean, d As Double) current And isNonNegative(d))
     End Function
 
