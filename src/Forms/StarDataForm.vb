@@ -25,18 +25,18 @@ Public Class StarDataForm
         ' Add any initialization after the InitializeComponent() call.
 
         'Load data
-        LoadDataArray(_DataFile.AStabilityArray, _dataGridA, "A")
+        LoadDataArray(_DataFile.AStabilityArray, dataGridA, "A")
         ' While _IsLoading is True, the CellValueChanged events raised by filling the grids skip
         ' UpdateDataFile.
-        LoadDataArray(_DataFile.BStabilityArray, _dataGridB, "B")
-        LoadDataArray(_DataFile.CStabilityArray, _dataGridC, "C")
-        LoadDataArray(_DataFile.DStabilityArray, _dataGridD, "D")
-        LoadDataArray(_DataFile.EStabilityArray, _dataGridE, "E")
-        LoadDataArray(_DataFile.FStabilityArray, _dataGridF, "F")
+        LoadDataArray(_DataFile.BStabilityArray, dataGridB, "B")
+        LoadDataArray(_DataFile.CStabilityArray, dataGridC, "C")
+        LoadDataArray(_DataFile.DStabilityArray, dataGridD, "D")
+        LoadDataArray(_DataFile.EStabilityArray, dataGridE, "E")
+        LoadDataArray(_DataFile.FStabilityArray, dataGridF, "F")
         ' Setting the count here raises ValueChanged, but _IsLoading makes that handler exit, so
         ' the data file is not written back.
         WindSpeedCount.Text = oDataFile.WindSpeedCount.ToString
-        LoadDataArray(_DataFile.GStabilityArray, _dataGridG, "G")
+        LoadDataArray(_DataFile.GStabilityArray, dataGridG, "G")
 
         If _DataFile.GStabilityArray.IsLoaded Then 'Should the G Tab be visible?
             ' CheckedChanged exits early during loading, so the constructor moves the G tab
@@ -47,7 +47,7 @@ Public Class StarDataForm
             ' The G page is added last, so it is the last page here. Toggling the check box relies
             ' on it staying last and being the only page in the hidden control.
             Dim gTab As TabPage = tabStabilityArray.TabPages(tabStabilityArray.TabPages.Count - 1)
-            _hiddenTabControl.TabPages.Add(gTab)
+            hiddenTabControl.TabPages.Add(gTab)
             tabStabilityArray.TabPages.Remove(gTab)
             chkGArray.Checked = False
         End If
@@ -177,10 +177,10 @@ Public Class StarDataForm
         Try
             ' Any failure, such as a cell that Double.Parse cannot read, is reported and the grid
             ' is reloaded from the stored array.
-            UpdateDataFile(_DataFile.AStabilityArray, _dataGridA, "A")
+            UpdateDataFile(_DataFile.AStabilityArray, dataGridA, "A")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.AStabilityArray, _dataGridA, "A")
+            LoadDataArray(_DataFile.AStabilityArray, dataGridA, "A")
         End Try
     End Sub
 
@@ -207,55 +207,55 @@ Public Class StarDataForm
 
     Private Sub dataGridB_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridB.CellValueChanged
         Try
-            UpdateDataFile(_DataFile.BStabilityArray, _dataGridB, "B")
+            UpdateDataFile(_DataFile.BStabilityArray, dataGridB, "B")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.BStabilityArray, _dataGridB, "B")
+            LoadDataArray(_DataFile.BStabilityArray, dataGridB, "B")
         End Try
     End Sub
 
     Private Sub dataGridC_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridC.CellValueChanged
         Try
-            UpdateDataFile(_DataFile.CStabilityArray, _dataGridC, "C")
+            UpdateDataFile(_DataFile.CStabilityArray, dataGridC, "C")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.CStabilityArray, _dataGridC, "C")
+            LoadDataArray(_DataFile.CStabilityArray, dataGridC, "C")
         End Try
     End Sub
 
     Private Sub dataGridD_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridD.CellValueChanged
         Try
-            UpdateDataFile(_DataFile.DStabilityArray, _dataGridD, "D")
+            UpdateDataFile(_DataFile.DStabilityArray, dataGridD, "D")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.DStabilityArray, _dataGridD, "D")
+            LoadDataArray(_DataFile.DStabilityArray, dataGridD, "D")
         End Try
     End Sub
 
     Private Sub dataGridE_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridE.CellValueChanged
         Try
-            UpdateDataFile(_DataFile.EStabilityArray, _dataGridE, "E")
+            UpdateDataFile(_DataFile.EStabilityArray, dataGridE, "E")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.EStabilityArray, _dataGridE, "E")
+            LoadDataArray(_DataFile.EStabilityArray, dataGridE, "E")
         End Try
     End Sub
 
     Private Sub dataGridF_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridF.CellValueChanged
         Try
-            UpdateDataFile(_DataFile.FStabilityArray, _dataGridF, "F")
+            UpdateDataFile(_DataFile.FStabilityArray, dataGridF, "F")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.FStabilityArray, _dataGridF, "F")
+            LoadDataArray(_DataFile.FStabilityArray, dataGridF, "F")
         End Try
     End Sub
 
     Private Sub dataGridG_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridG.CellValueChanged
         Try
-            UpdateDataFile(_DataFile.GStabilityArray, _dataGridG, "G")
+            UpdateDataFile(_DataFile.GStabilityArray, dataGridG, "G")
         Catch error_ As Exception
             MsgBox(error_.Message & "  Edit reverted.")
-            LoadDataArray(_DataFile.GStabilityArray, _dataGridG, "G")
+            LoadDataArray(_DataFile.GStabilityArray, dataGridG, "G")
         End Try
     End Sub
 #End Region
@@ -300,13 +300,13 @@ Public Class StarDataForm
 
         If chkGArray.Checked Then
             ' The G page is always the last page of whichever control holds it.
-            GTab = _hiddenTabControl.TabPages(_hiddenTabControl.TabPages.Count - 1)
+            GTab = hiddenTabControl.TabPages(hiddenTabControl.TabPages.Count - 1)
             tabStabilityArray.TabPages.Add(GTab)
-            _hiddenTabControl.TabPages.Remove(GTab)
+            hiddenTabControl.TabPages.Remove(GTab)
 
         Else
             GTab = tabStabilityArray.TabPages(tabStabilityArray.TabPages.Count - 1)
-            _hiddenTabControl.TabPages.Add(GTab)
+            hiddenTabControl.TabPages.Add(GTab)
             tabStabilityArray.TabPages.Remove(GTab)
         End If
         SetColumnVisibility()
@@ -325,26 +325,26 @@ Public Class StarDataForm
         ' Column 0 is Directions, so the columns after the count are hidden. For example, a count
         ' of 9 hides columns 10 to 15.
         For i = _DataFile.WindSpeedCount + 1 To 15
-            _dataGridA.Columns(i).Visible = False
-            _dataGridB.Columns(i).Visible = False
-            _dataGridC.Columns(i).Visible = False
-            _dataGridD.Columns(i).Visible = False
-            _dataGridE.Columns(i).Visible = False
-            _dataGridF.Columns(i).Visible = False
-            _dataGridG.Columns(i).Visible = False
-            If chkGArray.Checked Then _dataGridG.Columns(i).Visible = False
+            dataGridA.Columns(i).Visible = False
+            dataGridB.Columns(i).Visible = False
+            dataGridC.Columns(i).Visible = False
+            dataGridD.Columns(i).Visible = False
+            dataGridE.Columns(i).Visible = False
+            dataGridF.Columns(i).Visible = False
+            dataGridG.Columns(i).Visible = False
+            If chkGArray.Checked Then dataGridG.Columns(i).Visible = False
         Next
 
         ' Columns 1 to 6 are never hidden because the spin box minimum is 6.
         For i = 7 To _DataFile.WindSpeedCount
-            _dataGridA.Columns(i).Visible = True
-            _dataGridB.Columns(i).Visible = True
-            _dataGridC.Columns(i).Visible = True
-            _dataGridD.Columns(i).Visible = True
-            _dataGridE.Columns(i).Visible = True
-            _dataGridF.Columns(i).Visible = True
-            _dataGridG.Columns(i).Visible = True
-            If chkGArray.Checked Then _dataGridG.Columns(i).Visible = True
+            dataGridA.Columns(i).Visible = True
+            dataGridB.Columns(i).Visible = True
+            dataGridC.Columns(i).Visible = True
+            dataGridD.Columns(i).Visible = True
+            dataGridE.Columns(i).Visible = True
+            dataGridF.Columns(i).Visible = True
+            dataGridG.Columns(i).Visible = True
+            If chkGArray.Checked Then dataGridG.Columns(i).Visible = True
 
         Next
 
@@ -352,13 +352,13 @@ Public Class StarDataForm
     End Sub
 
     Private Sub SetAllColumnHeaders()
-        SetHeaderTex(_dataGridA)
-        SetHeaderTex(_dataGridB)
-        SetHeaderTex(_dataGridC)
-        SetHeaderTex(_dataGridD)
-        SetHeaderTex(_dataGridE)
-        SetHeaderTex(_dataGridF)
-        SetHeaderTex(_dataGridG)
+        SetHeaderTex(dataGridA)
+        SetHeaderTex(dataGridB)
+        SetHeaderTex(dataGridC)
+        SetHeaderTex(dataGridD)
+        SetHeaderTex(dataGridE)
+        SetHeaderTex(dataGridF)
+        SetHeaderTex(dataGridG)
     End Sub
 
     Private Sub SetHeaderTex(ByRef inGrid As DataGridView)

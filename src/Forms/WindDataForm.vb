@@ -177,11 +177,11 @@ Friend Class WindDataForm
 		Dim row As DataGridViewRow
 		Dim index As Integer = 0
 		For Each key As String In Me.DataFile.ExtendedAttributeKeys
-			If index < Me._gridExtended.Rows.Count Then
-				row = Me._gridExtended.Rows(index)
+			If index < Me.gridExtended.Rows.Count Then
+				row = Me.gridExtended.Rows(index)
 			Else
 				' Adds a row only when the grid has fewer rows than keys.
-				row = Me._gridExtended.Rows(Me._gridExtended.Rows.Add())
+				row = Me.gridExtended.Rows(Me.gridExtended.Rows.Add())
 			End If
 			index += 1
 			row.Cells.Item("colExtendedKey").Value = key
@@ -200,7 +200,7 @@ Friend Class WindDataForm
 		' Gives five decimals, e.g. 3.2 shows as "3.20000" and 12.345678 as "12.34568".
 		Dim format As String = "###0.00000"
 		Me._IsLoading = True
-		Me._txtUBAR.Text = Me.DataFile.UBAR.ToString(format)
+		Me.txtUBAR.Text = Me.DataFile.UBAR.ToString(format)
 		Me._IsLoading = False
 	End Sub
 
@@ -210,10 +210,10 @@ Friend Class WindDataForm
 		Dim format = "0.0000"
 
 		For dir As Integer = 0 To 15
-			If dir < Me._gridFrequency.Rows.Count Then
-				row = Me._gridFrequency.Rows(dir)
+			If dir < Me.gridFrequency.Rows.Count Then
+				row = Me.gridFrequency.Rows(dir)
 			Else
-				row = Me._gridFrequency.Rows(Me._gridFrequency.Rows.Add())
+				row = Me.gridFrequency.Rows(Me.gridFrequency.Rows.Add())
 			End If
 
 			For stab = 0 To 6
@@ -237,10 +237,10 @@ Friend Class WindDataForm
 		Dim format = "0.00"
 
 		For stab = 0 To 6
-			If stab < Me._gridArithmaticAvg.Rows.Count Then
-				row = Me._gridArithmaticAvg.Rows(stab)
+			If stab < Me.gridArithmaticAvg.Rows.Count Then
+				row = Me.gridArithmaticAvg.Rows(stab)
 			Else
-				row = Me._gridArithmaticAvg.Rows(Me._gridArithmaticAvg.Rows.Add())
+				row = Me.gridArithmaticAvg.Rows(Me.gridArithmaticAvg.Rows.Add())
 			End If
 			row.Cells.Item("colArithmaticStability").Value = Me.DataFile.StabilityArrayList.Item(stab)
 			row.Cells.Item("colArithmaticStability").ReadOnly = True
@@ -259,10 +259,10 @@ Friend Class WindDataForm
 		Dim format = "0.00"
 
 		For stab = 0 To 6
-			If stab < Me._gridHarmonicAvg.Rows.Count Then
-				row = Me._gridHarmonicAvg.Rows(stab)
+			If stab < Me.gridHarmonicAvg.Rows.Count Then
+				row = Me.gridHarmonicAvg.Rows(stab)
 			Else
-				row = Me._gridHarmonicAvg.Rows(Me._gridHarmonicAvg.Rows.Add())
+				row = Me.gridHarmonicAvg.Rows(Me.gridHarmonicAvg.Rows.Add())
 			End If
 			row.Cells.Item("colHarmonicStability").Value = Me.DataFile.StabilityArrayList.Item(stab)
 			row.Cells.Item("colHarmonicStability").ReadOnly = True
@@ -281,10 +281,10 @@ Friend Class WindDataForm
 		' Existing rows are reused and a row is only added when the grid is short, so reloading
 		' after a failed edit never duplicates rows.
 		For i = 0 To 15
-			If i < Me._gridDirectionFreq.Rows.Count Then
-				row = Me._gridDirectionFreq.Rows(i)
+			If i < Me.gridDirectionFreq.Rows.Count Then
+				row = Me.gridDirectionFreq.Rows(i)
 			Else
-				row = Me._gridDirectionFreq.Rows(Me._gridDirectionFreq.Rows.Add())
+				row = Me.gridDirectionFreq.Rows(Me.gridDirectionFreq.Rows.Add())
 			End If
 			row.Cells.Item("colDirections").Value = Modules.Helpers.GetWindDirectionString(CType(i, Model.EnumWindDirections))
 			row.Cells.Item("colDirections").ReadOnly = True
