@@ -196,11 +196,11 @@ Public Class WindDataFile
         For i As Integer = 0 To 15
             PERD(i) = Double.Parse(currentRow(i))
         Next
-        INFile.SetFieldWidths(udcatFormat)
+        inFile.SetFieldWidths(udcatFormat)
         For row As Integer = 0 To 6
-            CurrentRow = INFile.ReadFields
+            currentRow = inFile.ReadFields
             For column As Integer = 0 To 15
-                UDCAT(row, Column) = Double.Parse(CurrentRow(column))
+                UDCAT(row, column) = Double.Parse(currentRow(column))
             Next
 
         Next
@@ -218,7 +218,7 @@ Public Class WindDataFile
         '  * NUMBER STAB(INDEX)  DIRECTION(INDEX)    FRAW(INDEX)  UDAV
         inFile.SetFieldWidths(frawFormat)
         For column As Integer = 0 To 15
-            currentRow = INFile.ReadFields
+            currentRow = inFile.ReadFields
             For row As Integer = 0 To 6
                 FRAW(row, column) = Double.Parse(currentRow(row))
             Next
@@ -405,15 +405,15 @@ Public Class WindDataFile
     End Sub
     Private Sub InitializeArray(ByRef inArray As Double(), arraySize As Integer)
         Dim i As Integer
-        For i = 0 To ArraySize
+        For i = 0 To arraySize
             inArray(i) = 0.0
         Next
     End Sub
     Private Sub InitializeArray(ByRef inArray As Double(,), arrayXSize As Integer, arrayYSize As Integer)
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To ArrayXSize
-            For j = 0 To ArrayYSize
+        For i = 0 To arrayXSize
+            For j = 0 To arrayYSize
                 inArray(i, j) = 0.0
             Next
         Next
