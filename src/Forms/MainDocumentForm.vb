@@ -146,7 +146,7 @@ Public Class MainDocumentForm
     Private Sub SaveFile(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Try
-            Dim ChildForm As IChildFormInterface = GetChildFormInteface()
+            Dim ChildForm As IChildFormInterface = GetChildFormInterface()
 
             ' A file that was never loaded has no path yet, so it goes through the Save As flow
             ' instead.
@@ -166,7 +166,7 @@ Public Class MainDocumentForm
     ''' <summary>
     ''' Throws when no child window is active. Callers inside a Try show this text to the user.
     ''' </summary>
-    Private Function GetChildFormInteface() As IChildFormInterface
+    Private Function GetChildFormInterface() As IChildFormInterface
         Dim ChildForm As IChildFormInterface = Nothing
 
         If IsNothing(ActiveMdiChild) Then Throw New Exception("Please select a window before saving")
@@ -178,7 +178,7 @@ Public Class MainDocumentForm
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         Try
-            Dim ChildForm As IChildFormInterface = GetChildFormInteface()
+            Dim ChildForm As IChildFormInterface = GetChildFormInterface()
 
             ' The window title changes only when SaveFileAs returns True.
             If ChildForm.SaveFileAs("") Then
@@ -205,7 +205,7 @@ Public Class MainDocumentForm
 
     Private Sub ConvertStarToWind()
         Try
-            Dim ChildForm As IChildFormInterface = GetChildFormInteface()
+            Dim ChildForm As IChildFormInterface = GetChildFormInterface()
 
             ' Only star windows can be converted.
             If ChildForm.FormType <> "StarDataForm" Then
@@ -292,8 +292,8 @@ Public Class MainDocumentForm
         Try
 
             ' Any returned message counts as invalid, even when ValidateFile returns True. With no
-            ' active window, the exception text from GetChildFormInteface is shown instead.
-            If Not GetChildFormInteface.ValidateFile(Issues) Or Issues.Length > 0 Then
+            ' active window, the exception text from GetChildFormInterface is shown instead.
+            If Not GetChildFormInterface.ValidateFile(Issues) Or Issues.Length > 0 Then
                 MessageBox.Show("Form not valid with message: " & Issues)
             Else
                 MessageBox.Show("Form is valid.")

@@ -59,7 +59,7 @@ Public Class StarDataForm
         _Initialized = True
     End Sub
 
-    Private Sub StarDataFile_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub StarDataForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If Not _Initialized Then
             Me.Close()
             Throw New Exception("Tried to open a Star Data File form without initializing it.")
@@ -74,7 +74,7 @@ Public Class StarDataForm
 
         Dim directionIndex As Integer
         Dim dataRow As DataGridViewRow
-        Dim cellValue As String = "0.00000"
+        Dim cellFormat As String = "0.00000"
 
         For directionIndex = 0 To 15
             If directionIndex < oneDataGrid.Rows.Count Then
@@ -88,7 +88,7 @@ Public Class StarDataForm
             ' All 15 speed columns are filled, including those hidden by the wind speed count.
             For windSpeedIndex = 0 To 14
                 ' The "0.00000" format gives five decimals, e.g. 0.1234567 shows as "0.12346".
-                dataRow.Cells(columnPrefix & "Column" & (windSpeedIndex + 1).ToString).Value = oneArray.StabilityArrayData(directionIndex, windSpeedIndex).ToString(cellValue)
+                dataRow.Cells(columnPrefix & "Column" & (windSpeedIndex + 1).ToString).Value = oneArray.StabilityArrayData(directionIndex, windSpeedIndex).ToString(cellFormat)
             Next
         Next
 
@@ -260,7 +260,7 @@ Public Class StarDataForm
     End Sub
 #End Region
 
-    Private Sub StarDataFile_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub StarDataForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If _IsChanged Then
                 Dim hasSaved As Boolean
@@ -352,16 +352,16 @@ Public Class StarDataForm
     End Sub
 
     Private Sub SetAllColumnHeaders()
-        SetHeaderTex(dataGridA)
-        SetHeaderTex(dataGridB)
-        SetHeaderTex(dataGridC)
-        SetHeaderTex(dataGridD)
-        SetHeaderTex(dataGridE)
-        SetHeaderTex(dataGridF)
-        SetHeaderTex(dataGridG)
+        SetHeaderText(dataGridA)
+        SetHeaderText(dataGridB)
+        SetHeaderText(dataGridC)
+        SetHeaderText(dataGridD)
+        SetHeaderText(dataGridE)
+        SetHeaderText(dataGridF)
+        SetHeaderText(dataGridG)
     End Sub
 
-    Private Sub SetHeaderTex(ByRef inGrid As DataGridView)
+    Private Sub SetHeaderText(ByRef inGrid As DataGridView)
         Dim tempCol As String
         Dim headerText As String = ""
 

@@ -101,7 +101,7 @@ Public Class StarDataFile
     ''' 15 slots, the upper limit of WindSpeedCount.
     ''' </summary>
     Private _windSpeeds(14) As Double
-    Private _windSpeedSeperator As String = "These are the average wind speeds in meters per second"
+    Private _windSpeedSeparator As String = "These are the average wind speeds in meters per second"
     Private _numberOfDecimals As Integer = 5
 
     Public Property WindSpeeds() As Double()
@@ -216,21 +216,21 @@ Public Class StarDataFile
 
     Friend Function CalculateSumAllFrequencies() As Double
         Dim sum As Double
-        Dim PressumA As Double = GetStabilithSum(AStabilityArray)
-        Dim PressumB As Double = GetStabilithSum(BStabilityArray)
+        Dim PressumA As Double = GetStabilitySum(AStabilityArray)
+        Dim PressumB As Double = GetStabilitySum(BStabilityArray)
         Dim PressumAB As Double = PressumA + PressumB
-        Dim PressumC As Double = GetStabilithSum(CStabilityArray)
+        Dim PressumC As Double = GetStabilitySum(CStabilityArray)
         Dim PressumABC As Double = PressumAB + PressumC
-        Dim PressumD As Double = GetStabilithSum(DStabilityArray)
+        Dim PressumD As Double = GetStabilitySum(DStabilityArray)
         Dim PressumABCD As Double = PressumABC + PressumD
-        Dim PressumE As Double = GetStabilithSum(EStabilityArray)
+        Dim PressumE As Double = GetStabilitySum(EStabilityArray)
         Dim PressumABCDE As Double = PressumABCD + PressumE
-        Dim PressumF As Double = GetStabilithSum(FStabilityArray)
+        Dim PressumF As Double = GetStabilitySum(FStabilityArray)
         Dim PressumABCDEF As Double = PressumABCDE + PressumF
         sum = PressumABCDEF
         ' G adds to the total only when it was read.
         If GStabilityArray.IsLoaded Then
-            Dim PressumG As Double = GetStabilithSum(GStabilityArray)
+            Dim PressumG As Double = GetStabilitySum(GStabilityArray)
             sum = sum + PressumG
         End If
         Return sum
@@ -257,7 +257,7 @@ Public Class StarDataFile
             Using sr As New System.IO.StreamReader(path)
                 ' The count and decimals must be set before ReadInFile, since they fix the field
                 ' width and column count; this call also rewinds to the start.
-                SetWindsoeedCountFromFile(sr)
+                SetWindSpeedCountFromFile(sr)
                 ReadInFile(sr)
             End Using
             _isLoaded = True
@@ -268,7 +268,7 @@ Public Class StarDataFile
         Return responseval
     End Function
 
-    Private Sub SetWindsoeedCountFromFile(inFile As System.IO.StreamReader)
+    Private Sub SetWindSpeedCountFromFile(inFile As System.IO.StreamReader)
         Dim line As String = inFile.ReadLine
         ' Every value holds one '.', so the dot count on the first line is the number of speed
         ' columns; any other '.' on that line would inflate it.
@@ -321,7 +321,7 @@ Public Class StarDataFile
         Dim stabilityClassString As String
         Dim directionValue As Double
         Dim directionEnumResponse As EnumStarDirections
-        Dim startPostion As Integer
+        Dim startPosition As Integer
         Dim charCount As Integer = _numberOfDecimals + 2
         Try
 
@@ -343,8 +343,8 @@ Public Class StarDataFile
                 For j As Integer = 0 To WindSpeedCount - 1
                     ' Field j starts after the 7-character label written by WriteStabilityArray,
                     ' so the first value starts at column 7 whatever the field width.
-                    startPostion = 7 + (charCount) * j
-                    directionValue = Double.Parse(line.Substring(startPostion, charCount))
+                    startPosition = 7 + (charCount) * j
+                    directionValue = Double.Parse(line.Substring(startPosition, charCount))
                     ' The row comes from the direction text, not from the line order in the file.
                     directionEnumResponse = Helpers.GetStarDirectionEnum(directionString)
                     aStabilityArray.StabilityArrayData(directionEnumResponse, j) = directionValue
@@ -364,7 +364,7 @@ Public Class StarDataFile
 
     Private Sub ReadFileForWindSpeeds(ByRef inFile As System.IO.StreamReader, line As String)
 
-        If line = _windSpeedSeperator Then
+        If line = _windSpeedSeparator Then
             line = inFile.ReadLine()
             Dim words() As String = line.Split(New Char() {","c})
             Dim curWindSpeed As Double
@@ -416,7 +416,7 @@ Public Class StarDataFile
         Dim responseOK As Boolean = True
         Dim windSpeeds As String = ""
         Dim isFirst As Boolean = True
-        outFile.WriteLine(_windSpeedSeperator)
+        outFile.WriteLine(_windSpeedSeparator)
         For i As Integer = 0 To Me.WindSpeedCount - 1
             If Not isFirst Then
                 windSpeeds &= ","
@@ -521,35 +521,33 @@ ExitFunction:
     End Function
 
     Private Function ValidateWindSpeeds(ByRef pErrorMessage As String) As Boolean
-        ' Reused as "message already has text", deciding whether a two-space gap goes before the
-        ' next message.
-        Dim responseOK As Boolean = pErrorMessage.Length > 5
-        Dim previousWindSpeed As Double = 0.0
-        Dim firstCheck As Boolean = False
+        Dim hasMessage As Boolean = pErrorMessage.Length > 5
+        Dim windSpeed As Double = 0.0
+        Dim hasGivenGreaterThanZeroError As Boolean = False
         Dim hasGivenIncreasingFirstError As Boolean = False
         Dim response As Boolean = True
         For i As Integer = 0 To Me.WindSpeedCount - 1
-            previousWindSpeed = Me.WindSpeeds(i)
+            windSpeed = Me.WindSpeeds(i)
 
-            If previousWindSpeed <= 0.0 And Not firstCheck Then
+            If windSpeed <= 0.0 And Not hasGivenGreaterThanZeroError Then
                 response = False
-                If responseOK Then
+                If hasMessage Then
                     pErrorMessage &= "  "
                 Else
-                    responseOK = True
+                    hasMessage = True
                 End If
-                firstCheck = True
+                hasGivenGreaterThanZeroError = True
                 pErrorMessage &= "Average Wind Speeds must be greater than zero."
             End If
 
             ' A next speed of zero or less is left to the greater-than-zero message; each message
             ' is added at most once. Speeds 1, 3, 2 give one "increasing" message.
-            If i < (Me.WindSpeedCount - 1) AndAlso Not hasGivenIncreasingFirstError AndAlso previousWindSpeed >= Me.WindSpeeds(i + 1) AndAlso Me.WindSpeeds(i + 1) > 0.0 Then
+            If i < (Me.WindSpeedCount - 1) AndAlso Not hasGivenIncreasingFirstError AndAlso windSpeed >= Me.WindSpeeds(i + 1) AndAlso Me.WindSpeeds(i + 1) > 0.0 Then
                 response = False
-                If responseOK Then
+                If hasMessage Then
                     pErrorMessage = pErrorMessage & "  "
                 Else
-                    responseOK = True
+                    hasMessage = True
                 End If
                 hasGivenIncreasingFirstError = True
                 pErrorMessage = pErrorMessage & "Average Wind Speeds must be increasing from the previous column."
@@ -568,7 +566,7 @@ ExitFunction:
         Return inStabilityArray.StabilityArrayData.Cast(Of Double)().Aggregate(Of Boolean)(True, Function(current As Boolean, d As Double) current And isNonNegative(d))
     End Function
 
-    Private Function GetStabilithSum(ByRef pStabilityArray As StabilityArray) As Double
+    Private Function GetStabilitySum(ByRef pStabilityArray As StabilityArray) As Double
         ' Sums all 16 x 15 cells, so unused speed columns must stay zero or they inflate the
         ' total.
         Return pStabilityArray.StabilityArrayData.Cast(Of Double)().Sum()
@@ -606,10 +604,9 @@ ExitFunction:
         End Select
     End Function
 
-    Friend Function GetValueBySelector(selectionarray As Integer, direction As Integer, stabilityclass As Integer) As Double
+    Friend Function GetValueBySelector(selectionarray As Integer, direction As Integer, windSpeedIndex As Integer) As Double
         Dim selectedStabilityArray As StabilityArray = GetStabilityArrayByNumber(selectionarray)
-        ' The third argument indexes the speed column, 0 to 14.
-        Return selectedStabilityArray.StabilityArrayData(direction, stabilityclass)
+        Return selectedStabilityArray.StabilityArrayData(direction, windSpeedIndex)
     End Function
 
     Public Sub SetInitialWindSpeeds()
