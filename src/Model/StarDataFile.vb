@@ -59,7 +59,7 @@ Public Class StabilityArray
 
     Public Sub New(inClass As Char, inSpeedCount As Integer)
         ' 15 is the highest count the 15-column array can hold.
-        If inSpeedCount < 6 Or inSpeedCount > 15 Then
+        If inSpeedCount < MinNumberOfWindSpeeds Or inSpeedCount > MaxNumberOfWindSpeeds Then
             Throw New Exception("The number of speeds was not between 6 and 15")
         End If
 
@@ -200,7 +200,7 @@ Public Class StarDataFile
             Return _windSpeedCount
         End Get
         Set(value As Integer)
-            If value < 6 Or value > 15 Then
+            If value < MinNumberOfWindSpeeds Or value > MaxNumberOfWindSpeeds Then
                 Throw New Exception("Tried to set a wind speed count below 6 or above 15")
             End If
             _windSpeedCount = value
@@ -215,23 +215,12 @@ Public Class StarDataFile
     End Sub
 
     Friend Function CalculateSumAllFrequencies() As Double
-        Dim sum As Double
-        Dim PressumA As Double = GetStabilitySum(AStabilityArray)
-        Dim PressumB As Double = GetStabilitySum(BStabilityArray)
-        Dim PressumAB As Double = PressumA + PressumB
-        Dim PressumC As Double = GetStabilitySum(CStabilityArray)
-        Dim PressumABC As Double = PressumAB + PressumC
-        Dim PressumD As Double = GetStabilitySum(DStabilityArray)
-        Dim PressumABCD As Double = PressumABC + PressumD
-        Dim PressumE As Double = GetStabilitySum(EStabilityArray)
-        Dim PressumABCDE As Double = PressumABCD + PressumE
-        Dim PressumF As Double = GetStabilitySum(FStabilityArray)
-        Dim PressumABCDEF As Double = PressumABCDE + PressumF
-        sum = PressumABCDEF
+        Dim sum As Double = GetStabilitySum(AStabilityArray) + GetStabilitySum(BStabilityArray) +
+                            GetStabilitySum(CStabilityArray) + GetStabilitySum(DStabilityArray) +
+                            GetStabilitySum(EStabilityArray) + GetStabilitySum(FStabilityArray)
         ' G adds to the total only when it was read.
         If GStabilityArray.IsLoaded Then
-            Dim PressumG As Double = GetStabilitySum(GStabilityArray)
-            sum = sum + PressumG
+            sum = sum + GetStabilitySum(GStabilityArray)
         End If
         Return sum
     End Function
